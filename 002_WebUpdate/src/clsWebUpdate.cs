@@ -1,0 +1,586 @@
+namespace WebUpdate {
+    using ICSharpCode.SharpZipLib.Zip;
+    using Microsoft.VisualBasic;
+    using Microsoft.VisualBasic.CompilerServices;
+    using System;
+    using System.Diagnostics;
+    using System.IO;
+    using System.Net;
+    using System.Runtime.CompilerServices;
+    using System.Windows.Forms;
+    
+    public class clsWebUpdate {
+        private bool _blnError;
+        
+        private string _strErrorMsg;
+        
+        private string _uri;
+        
+        private string _updatefile;
+        
+        private string _setupfilename;
+        
+        private string _appname;
+        
+        private string _appdescription;
+        
+        private int _appmajor;
+        
+        private int _appminor;
+        
+        private int _appbuild;
+        
+        private int _apprevision;
+        
+        private string _downloadedfile;
+        
+        private bool _downloadit;
+        
+        private bool _installit;
+        
+        private bool _savedownloadedfile;
+        
+        private int webappmajor;
+        
+        private int webappminor;
+        
+        private int webappbuild;
+        
+        private int webapprevision;
+        
+        private string tempfilename;
+        
+        public clsWebUpdate() {
+            this._blnError = false;
+            this._strErrorMsg = "";
+            this._uri = "";
+            this._updatefile = "";
+            this._setupfilename = "";
+            this._appname = "";
+            this._appdescription = "";
+            this._appmajor = 0;
+            this._appminor = 0;
+            this._appbuild = 0;
+            this._apprevision = 0;
+            this._downloadedfile = "";
+            this._downloadit = false;
+            this._installit = false;
+            this._savedownloadedfile = false;
+            this.webappmajor = 0;
+            this.webappminor = 0;
+            this.webappbuild = 0;
+            this.webapprevision = 0;
+            this.tempfilename = "";
+        }
+        
+        public object blnError {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_blnError);
+                return objectValue;
+            }
+            set {
+                _blnError = Conversions.ToBoolean(value);
+            }
+        }
+        
+        public object strErrorMsg {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_strErrorMsg);
+                return objectValue;
+            }
+            set {
+                _strErrorMsg = Conversions.ToString(value);
+            }
+        }
+        
+        public object uri {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_uri);
+                return objectValue;
+            }
+            set {
+                _uri = Conversions.ToString(value);
+            }
+        }
+        
+        public object updatefile {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_updatefile);
+                return objectValue;
+            }
+            set {
+                _updatefile = Conversions.ToString(value);
+            }
+        }
+        
+        public object setupfilename {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_setupfilename);
+                return objectValue;
+            }
+            set {
+                _setupfilename = Conversions.ToString(value);
+            }
+        }
+        
+        public object appname {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_appname);
+                return objectValue;
+            }
+            set {
+                _appname = Conversions.ToString(value);
+            }
+        }
+        
+        public object appdescription {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_appdescription);
+                return objectValue;
+            }
+            set {
+                _appdescription = Conversions.ToString(value);
+            }
+        }
+        
+        public object appmajor {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_appmajor);
+                return objectValue;
+            }
+            set {
+                _appmajor = Conversions.ToInteger(value);
+            }
+        }
+        
+        public object appminor {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_appminor);
+                return objectValue;
+            }
+            set {
+                _appminor = Conversions.ToInteger(value);
+            }
+        }
+        
+        public object appbuild {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_appbuild);
+                return objectValue;
+            }
+            set {
+                _appbuild = Conversions.ToInteger(value);
+            }
+        }
+        
+        public object apprevision {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_apprevision);
+                return objectValue;
+            }
+            set {
+                _apprevision = Conversions.ToInteger(value);
+            }
+        }
+        
+        public object downloadedfile {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_downloadedfile);
+                return objectValue;
+            }
+            set {
+                _downloadedfile = Conversions.ToString(value);
+            }
+        }
+        
+        public object installit {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_installit);
+                return objectValue;
+            }
+            set {
+                _installit = Conversions.ToBoolean(value);
+            }
+        }
+        
+        public object downloadit {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_downloadit);
+                return objectValue;
+            }
+            set {
+                _downloadit = Conversions.ToBoolean(value);
+            }
+        }
+        
+        public object savedownloadedfile {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_savedownloadedfile);
+                return objectValue;
+            }
+            set {
+                _savedownloadedfile = Conversions.ToBoolean(value);
+            }
+        }
+        
+        public bool CheckUpdate() {
+            bool returnValue = false;
+            try {
+                WebClient CheckUpdateClient = new WebClient();
+                StreamReader CheckUpdateStream = new StreamReader(CheckUpdateClient.OpenRead((this._uri + this._updatefile)));
+                string CheckUpdateText = CheckUpdateStream.ReadToEnd();
+                CheckUpdateStream.Close();
+                if ((Operators.CompareString(CheckUpdateText, "", false) != 0)) {
+                    string[] updatestringarray = Strings.Split(CheckUpdateText, ";", -1, CompareMethod.Binary);
+                    long updatearrayi = 0L;
+                    do {
+                        if ((Operators.CompareString(this._appname, "", false) == 0)) {
+                            break;
+                        }
+                        if (updatestringarray[((int)(updatearrayi))].ToLower().Contains(this._appname.ToLower())) {
+                            string[] linestringarray = Strings.Split(updatestringarray[((int)(updatearrayi))], ",", -1, CompareMethod.Binary);
+                            string[] vers = Strings.Split(linestringarray[1], ".", -1, CompareMethod.Binary);
+                            if ((checked((Information.UBound(vers, 1) + 1)) >= 1)) {
+                                if ((Operators.CompareString(vers[0], "", false) != 0)) {
+                                    this.webappmajor = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[0]))))));
+                                }
+                            }
+                            if ((checked((Information.UBound(vers, 1) + 1)) >= 2)) {
+                                if ((Operators.CompareString(vers[1], "", false) != 0)) {
+                                    this.webappminor = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[1]))))));
+                                }
+                            }
+                            if ((checked((Information.UBound(vers, 1) + 1)) >= 3)) {
+                                if ((Operators.CompareString(vers[2], "", false) != 0)) {
+                                    this.webappbuild = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[2]))))));
+                                }
+                            }
+                            if ((checked((Information.UBound(vers, 1) + 1)) >= 4)) {
+                                if ((Operators.CompareString(vers[3], "", false) != 0)) {
+                                    this.webapprevision = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[3]))))));
+                                }
+                            }
+                            if ((this.webappmajor > this._appmajor)) {
+                                returnValue = true;
+                                break;
+                            }
+                            if (((this.webappmajor == this._appmajor) 
+                                        && (this.webappminor > this._appminor))) {
+                                returnValue = true;
+                            }
+                            else {
+                                if (((this.webappmajor == this._appmajor) 
+                                            && ((this.webappminor == this._appminor) 
+                                            && (this.webappbuild > this._appbuild)))) {
+                                    returnValue = true;
+                                }
+                                else {
+                                    if (((this.webappmajor == this._appmajor) 
+                                                && ((this.webappminor == this._appminor) 
+                                                && ((this.webappbuild == this._appbuild) 
+                                                && (this.webapprevision > this._apprevision))))) {
+                                        returnValue = true;
+                                    }
+                                }
+                            }
+                            break;
+                        }
+                        updatearrayi = checked((updatearrayi + 1L));
+                    }
+                    while ((updatearrayi <= Information.UBound(updatestringarray, 1)));
+                }
+            }
+            catch (Exception exc) {
+                ProjectData.SetProjectError(exc);
+                Exception ex = exc;
+                returnValue = false;
+                this._blnError = true;
+                if ((this._strErrorMsg.Length > 0)) {
+                    this._strErrorMsg = (this._strErrorMsg + (Environment.NewLine + ex.Message));
+                }
+                else {
+                    this._strErrorMsg = ex.Message;
+                }
+                ProjectData.ClearProjectError();
+            }
+            if (((returnValue && this._downloadit) 
+                        && (this._blnError == false))) {
+                object anUpdatedAvailable = this.DownloadUpdate_Progress();
+            }
+            return returnValue;
+        }
+        
+        public bool DownloadUpdate() {
+            bool returnValue = false;
+            try {
+                WebClient DownloadUpdateClient = new WebClient();
+                tempfilename = My.MyProject.Computer.FileSystem.GetTempFileName();
+                tempfilename = (Path.GetFullPath(tempfilename) + "autoupdate.exe");
+                DownloadUpdateClient.DownloadFile((this._uri + this._setupfilename), tempfilename);
+                returnValue = true;
+            }
+            catch (Exception exc) {
+                ProjectData.SetProjectError(exc);
+                Exception ex = exc;
+                returnValue = false;
+                this._blnError = true;
+                if ((this._strErrorMsg.Length > 0)) {
+                    this._strErrorMsg = (this._strErrorMsg + (Environment.NewLine + ex.Message));
+                }
+                else {
+                    this._strErrorMsg = ex.Message;
+                }
+                ProjectData.ClearProjectError();
+            }
+            return returnValue;
+        }
+        
+        public bool DownloadUpdate_Progress() {
+            byte[] buffer = new byte[1025];
+            int bytesRead;
+            int bytesCount = 0;
+            bool returnValue = false;
+            frmWebUpdate frm = new frmWebUpdate();
+            FileStream outputStream = null;
+
+            frm.Label1.Text = this._appdescription;
+            frm.Label2.Text = string.Format(frm.Label2.Text, this._appmajor.ToString(), this._appminor.ToString(), this._appbuild.ToString(), this._apprevision.ToString());
+            frm.Label3.Text = string.Format(frm.Label3.Text, this.webappmajor.ToString(), this.webappminor.ToString(), this.webappbuild.ToString(), this.webapprevision.ToString());
+            frm.Show();
+            frm.Refresh();
+            returnValue = false;
+            try {
+                tempfilename = My.MyProject.Computer.FileSystem.GetTempFileName();
+                this.tempfilename = (Path.GetDirectoryName(tempfilename) + ("\\" + (Path.GetFileNameWithoutExtension(this._setupfilename) + ("_" + (Convert.ToInt16(this.webappmajor) + ("-" + (Convert.ToInt16(this.webappminor) + ("-" + (Convert.ToInt16(this.webappbuild) + ("-" + (Convert.ToInt16(this.webapprevision) + Path.GetExtension(this._setupfilename))))))))))));
+                outputStream = new FileStream(tempfilename, FileMode.Create, FileAccess.Write);
+                
+                WebRequest req = WebRequest.Create((this._uri + this._setupfilename));
+                WebResponse resp = req.GetResponse();
+                this.FileDownloadSizeObtained(resp.ContentLength, ref frm);
+                Stream dataStreamRead = resp.GetResponseStream();
+                do {
+                    bytesRead = dataStreamRead.Read(buffer, 0, 1024);
+                    outputStream.Write(buffer, 0, bytesRead);
+                    bytesCount = checked(bytesCount + bytesRead);
+                    if (resp.ContentLength < bytesCount) {
+                        this.AmountDownloadedChanged(resp.ContentLength, frm);
+                    } else {
+                        this.AmountDownloadedChanged(bytesCount, frm);
+                    }
+                    if ((Operators.CompareString(frm.KryptonButton1.Text, "Canceling...", false) == 0)) {
+                        throw new ArgumentException("User cancelled download.");
+                    }
+                    Application.DoEvents();
+                }
+                while (bytesRead > 0);
+                dataStreamRead.Close();
+                dataStreamRead = null;
+                resp.Close();
+                resp = null;
+                outputStream.Close();
+                outputStream = null;
+                frm.Close();
+                frm = null;
+                returnValue = true;
+                if (this._savedownloadedfile) {
+                    this._downloadedfile = (My.MyProject.Computer.FileSystem.SpecialDirectories.Desktop + ("\\" + Path.GetFileName(tempfilename)));
+                    if (File.Exists(this._downloadedfile)) {
+                        File.Delete(this._downloadedfile);
+                    }
+                    File.Move(tempfilename, this._downloadedfile);
+                }
+                else {
+                    this._downloadedfile = tempfilename;
+                }
+                if (this._installit) {
+                    object anUpdatedAvailable = this.InstallUpdate();
+                }
+            }
+            catch (Exception exc) {
+                ProjectData.SetProjectError(exc);
+                Exception ex = exc;
+                if ((outputStream != null)) {
+                    outputStream.Close();
+                    outputStream = null;
+                }
+                if (frm != null) {
+                    frm.Close();
+                    frm = null;
+                }
+                returnValue = false;
+                this._blnError = true;
+                if ((this._strErrorMsg.Length > 0)) {
+                    this._strErrorMsg = (this._strErrorMsg + (Environment.NewLine + ex.Message));
+                }
+                else {
+                    this._strErrorMsg = ex.Message;
+                }
+                ProjectData.ClearProjectError();
+            }
+            return returnValue;
+        }
+
+        public bool InstallUpdate() {
+            bool returnValue;
+            string zipfile = "";
+            
+            returnValue = false;
+            try {
+                zipfile = this.ExtractArchive(this._downloadedfile, Path.GetDirectoryName(tempfilename));
+                if (File.Exists(zipfile)) {
+                    Process.Start(zipfile);
+                    returnValue = true;
+                }
+            }
+            catch (Exception exc) {
+                ProjectData.SetProjectError(exc);
+                Exception ex = exc;
+                returnValue = false;
+                this._blnError = true;
+                if ((this._strErrorMsg.Length > 0)) {
+                    this._strErrorMsg = (this._strErrorMsg + (Environment.NewLine + ex.Message));
+                }
+                else {
+                    this._strErrorMsg = ex.Message;
+                }
+                ProjectData.ClearProjectError();
+            }
+            return returnValue;
+        }
+        
+        public string ExtractArchive(string zipFilename, string ExtractDir) {
+            string returnValue;
+            try {
+                
+                // Stream reader/writers
+                FileStream streamWriter;
+                ZipEntry ZipEntry;
+                ZipInputStream ZipInStream = new ZipInputStream(new FileStream(zipFilename, FileMode.Open, FileAccess.Read));
+                
+                streamWriter = null;
+                returnValue = "";
+                
+                ZipEntry = ZipInStream.GetNextEntry();
+                Directory.CreateDirectory(ExtractDir);
+
+                // Unzip the file
+                while ((ZipEntry != null)) {
+                    string entryPath = GetEntryPath(ExtractDir, ZipEntry.Name);
+                    if (ZipEntry.IsDirectory) {
+                        Directory.CreateDirectory(entryPath);
+                    }
+                    else {
+                        // Save the name of the setup file
+                        if (ZipEntry.Name.ToLower().Contains("setup")) {
+                            returnValue = entryPath;
+                        }
+                        // Create the output directory
+                        if (!Directory.Exists(Path.GetDirectoryName(entryPath))) {
+                            Directory.CreateDirectory(Path.GetDirectoryName(entryPath));
+                        }
+                        streamWriter = new FileStream(entryPath, FileMode.Create, FileAccess.Write);
+                        
+                        byte[] buffer = new byte[4097];
+                        int bytesRead;
+                        bytesRead = ZipInStream.Read(buffer, 0, 4096);
+                        while ((bytesRead > 0)) {
+                            streamWriter.Write(buffer, 0, bytesRead);
+                            bytesRead = ZipInStream.Read(buffer, 0, 4096);
+                        }
+                        streamWriter.Close();
+                    }
+                    try {
+                        ZipEntry = ZipInStream.GetNextEntry();
+                    }
+                    catch (Exception ex) {
+                        ProjectData.SetProjectError(ex);
+                        ZipEntry = null;
+                        ProjectData.ClearProjectError();
+                    }
+                }
+                if (ZipInStream != null) {
+                    ZipInStream.Close();
+                }
+                if (streamWriter != null) {
+                    streamWriter.Close();
+                }
+            }
+            catch (Exception exc) {
+                ProjectData.SetProjectError(exc);
+                Exception ex = exc;
+                returnValue = "";
+                this._blnError = true;
+                if ((this._strErrorMsg.Length > 0)) {
+                    this._strErrorMsg = (this._strErrorMsg + (Environment.NewLine + ex.Message));
+                }
+                else {
+                    this._strErrorMsg = ex.Message;
+                }
+                ProjectData.ClearProjectError();
+            }
+            return returnValue;
+        }
+        
+        private static string GetEntryPath(string ExtractDir, string entryName) {
+            string baseDir = Path.GetFullPath(ExtractDir + "\\");
+            string fullPath = Path.GetFullPath(ExtractDir + "\\" + entryName);
+            if (!fullPath.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase)) {
+                throw new IOException("Archive entry is outside the extraction folder: " + entryName);
+            }
+            return fullPath;
+        }
+        
+        private void FileDownloadSizeObtained(long iFileSize, ref frmWebUpdate frm) {
+            frm.ProgressBar1.Value = 0;
+            frm.ProgressBar1.Maximum = System.Convert.ToInt32(iFileSize);
+            frm.Refresh();
+        }
+        
+        private void AmountDownloadedChanged(long iNewProgress, frmWebUpdate frm) {
+            frm.ProgressBar1.Value = System.Convert.ToInt32(iNewProgress);
+            frm.KryptonLabel2.Text = (this.FormatFileSize(iNewProgress) + (" of " + (this.FormatFileSize(frm.ProgressBar1.Maximum) + " downloaded")));
+            frm.Refresh();
+        }
+        
+        private void FileDownloadComplete(frmWebUpdate frm) {
+            frm.ProgressBar1.Value = frm.ProgressBar1.Maximum;
+            frm.KryptonLabel2.Text = "File downloaded successfully";
+            frm.Refresh();
+        }
+
+        public string FormatFileSize(long Size) {
+            string returnValue;
+            
+            try {
+                long KiloByte = 1024;
+                long MegaByte = checked((KiloByte * KiloByte));
+                if ((Size < KiloByte)) {
+                    returnValue = (Size.ToString("D") + " bytes");
+                    return returnValue;
+                }
+                if (((((double)(Size)) / ((double)(KiloByte))) < 1000)) {
+                    returnValue = ((((double)(Size)) / ((double)(KiloByte))).ToString("N") + "KB");
+                    return returnValue;
+                }
+                if ((((((double)(Size)) / ((double)(KiloByte))) < 1000000)) 
+                            && (((((double)(Size)) / ((double)(KiloByte))) >= 1000))) {
+                    returnValue = ((((double)(Size)) / ((double)(MegaByte))).ToString("N") + "MB");
+                    return returnValue;
+                }
+                if ((((((double)(Size)) / ((double)(KiloByte))) < 10000000)) 
+                            && (((((double)(Size)) / ((double)(KiloByte))) >= 1000000))) {
+                    returnValue = ((((double)(Size)) / ((double)(MegaByte)) / KiloByte).ToString("N") + "GB");
+                    return returnValue;
+                }
+            }
+            catch (Exception exc) {
+                ProjectData.SetProjectError(exc);
+                Exception ex = exc;
+                returnValue = Size.ToString();
+                ProjectData.ClearProjectError();
+                return returnValue;
+            }
+            return Size.ToString();
+        }
+    }
+}
