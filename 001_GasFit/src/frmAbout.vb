@@ -83,7 +83,7 @@ Public Class frmAbout
         Dim blnAvailable As Boolean
         Dim Update As New WebUpdate.clsWebUpdate
 
-        Update.url = "https://www.vendorsite.example/download/"
+        Update.uri = My.Settings.UpdateUrl
         Update.updatefile = "update.txt"
         Update.setupfilename = "gasfit_setup.zip"
         Update.appname = "gasfit"

@@ -17,7 +17,7 @@ Partial Public Class frmGasFit
     ''' Loads a .GFF settings file into the form's controls. When AutoOpen is set, the dialog is
     ''' skipped and the path already in strGasFitFilename is used.
     ''' </summary>
-    Private Sub KryptonButton2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub KryptonButton2_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButton2.Click
         If Not AutoOpen Then
             With OpenFileDialog1
                 .FileName = ""
@@ -179,7 +179,7 @@ Partial Public Class frmGasFit
     ''' Writes every setting to strGasFitFilename as XML. If the file exists, Yes overwrites it in
     ''' place, No asks for a new name, and Cancel aborts.
     ''' </summary>
-    Private Sub KryptonButton5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub KryptonButton5_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButton5.Click
         ' Holds a DialogResult. It stays 0 when the file does not exist, so it matches neither
         ' Cancel nor No.
         Dim boolOverwrite As Integer

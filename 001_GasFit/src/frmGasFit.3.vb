@@ -22,7 +22,7 @@ Partial Public Class frmGasFit
     ''' the arguments from the options, then starts R. Either it captures R's output into a warnings
     ''' log and opens that log in an editor, or it waits for R in its own window.
     ''' </summary>
-    Private Sub KryptonButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KryptonButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton4.Click
         ' --------------------------------------------------------------------
         Dim strUsrR As String = "SCRIPT_KEY"
         Dim objApp As New CryptoRegLib.clsCrypto
@@ -481,7 +481,7 @@ Partial Public Class frmGasFit
 
     End Function
 
-    Private Sub KryptonButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KryptonButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton6.Click
 
         Dim frmAbouts As New frmAbout
         frmAbouts.ShowDialog()
@@ -492,7 +492,7 @@ Partial Public Class frmGasFit
     ''' With no stored run, it asks and then disposes the form. With a live process, it asks before
     ''' killing it. Declining either question leaves the form open.
     ''' </summary>
-    Private Sub KryptonButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KryptonButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
         ' ----------------------------------------------------------------
         Dim objProcess As Process = LaunchedProcess
         ' ----------------------------------------------------------------
@@ -575,7 +575,7 @@ Partial Public Class frmGasFit
     ''' Starts Rgui.EXE from the folder of the selected R engine. Nothing happens when no engine is
     ''' selected or that file does not exist.
     ''' </summary>
-    Private Sub KryptonButton13_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub KryptonButton13_Click(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonButton13.Click
 
         Dim strRguiexecutable As String
 
@@ -603,7 +603,7 @@ Partial Public Class frmGasFit
     ''' <summary>
     ''' The /x list depends on this box being checked, not on KryptonTextBox5 being enabled.
     ''' </summary>
-    Private Sub KryptonCheckBox16_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub KryptonCheckBox16_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonCheckBox16.CheckedChanged
 
         If KryptonCheckBox16.Checked = True Then
 
@@ -621,7 +621,7 @@ Partial Public Class frmGasFit
     ''' Only the first dropped file is taken. It is added to the list on every drop, even if it is
     ''' already there.
     ''' </summary>
-    Private Sub KryptonComboBox2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub KryptonComboBox2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles KryptonComboBox2.DragDrop
         Dim strFilename As String
 
         strFilename = e.Data.GetData(DataFormats.FileDrop)(0)
@@ -637,7 +637,7 @@ Partial Public Class frmGasFit
     ''' Without Copy the effect stays None and DragDrop is not raised, so only file drops reach the
     ''' handler above.
     ''' </summary>
-    Private Sub KryptonComboBox2_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub KryptonComboBox2_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles KryptonComboBox2.DragEnter, KryptonTextBox1.DragEnter, KryptonTextBox2.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         End If
@@ -648,7 +648,7 @@ Partial Public Class frmGasFit
     ''' Rescans the R engines and selects the last one listed. When none are found, the box text is
     ''' left unchanged.
     ''' </summary>
-    Private Sub KryptonButton14_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub KryptonButton14_Click(ByVal sender As Object, ByVal e As EventArgs) Handles KryptonButton14.Click
 
         Me.Cursor = Cursors.WaitCursor
         KryptonButton13.Visible = False
@@ -692,7 +692,7 @@ Partial Public Class frmGasFit
     ''' Keeps strFilename in step with the box. The label shows the file name followed by its short
     ''' name in parentheses. Clearing the box leaves the label as it was.
     ''' </summary>
-    Private Sub KryptonTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KryptonTextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonTextBox1.TextChanged
         If strFilename <> KryptonTextBox1.Text Then strFilename = KryptonTextBox1.Text
         Me.ToolTip1.SetToolTip(KryptonTextBox1.TextBox, strFilename)
         If strFilename <> "" Then
@@ -721,7 +721,7 @@ Partial Public Class frmGasFit
     ''' <summary>
     ''' Works like the dataset box, for strParmsFilename and lblParmsFilename.
     ''' </summary>
-    Private Sub KryptonTextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub KryptonTextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonTextBox2.TextChanged
 
         If strParmsFilename <> KryptonTextBox2.Text Then strParmsFilename = KryptonTextBox2.Text
         Me.ToolTip1.SetToolTip(KryptonTextBox2.TextBox, strParmsFilename)
@@ -776,11 +776,11 @@ Partial Public Class frmGasFit
         IsFormVisible = False
     End Function
 
-    Private Sub KryptonComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KryptonComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonComboBox2.SelectedIndexChanged
         Me.ToolTip1.SetToolTip(KryptonComboBox2.ComboBox, KryptonComboBox2.Text)
     End Sub
 
-    Private Sub KryptonComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KryptonComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonComboBox1.SelectedIndexChanged
         Me.ToolTip1.SetToolTip(KryptonComboBox1.ComboBox, KryptonComboBox1.Text)
     End Sub
     ''' <summary>
@@ -788,7 +788,7 @@ Partial Public Class frmGasFit
     ''' pass: at 300 dpi the target is 3600, and 3240 to 3960 are accepted. Yes applies the target,
     ''' Cancel returns focus to the size box and No keeps the current size.
     ''' </summary>
-    Private Sub KryptonTextBox7_LostFocus(sender As Object, e As EventArgs)
+    Private Sub KryptonTextBox7_LostFocus(sender As Object, e As EventArgs) Handles KryptonTextBox7.LostFocus
 
         Dim Width As Long = Convert.ToInt64(KryptonNumericUpDown2.Value)
         Dim CurResolution As Long = CLng(KryptonTextBox7.Text)

@@ -144,4 +144,180 @@ Partial Public Class frmGasFit
         MyBase.Dispose(disposing)
     End Sub
 
+    ''' <summary>
+    ''' The process of the running analysis, kept so Stop and Exit can find and kill it.
+    ''' </summary>
+    Private Property LaunchedProcess() As System.Diagnostics.Process
+        Get
+            Return mProcess
+        End Get
+        Set(ByVal value As System.Diagnostics.Process)
+            mProcess = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Returns the short (8.3) form of strLongPath. Where the call fails, or kernel32 is not
+    ''' available (as under Mono), the path comes back unchanged.
+    ''' </summary>
+    Private Function GetShortPathName(ByVal strLongPath As String, ByVal intBufferSize As DirectoryPathLength) As String
+        Dim objStringBuilder As New StringBuilder(intBufferSize)
+        Try
+            Dim intLength As Integer = GetShortPathName(strLongPath, objStringBuilder, CInt(intBufferSize))
+            If intLength > 0 And intLength <= intBufferSize Then Return objStringBuilder.ToString
+        Catch ex As Exception
+        End Try
+        Return strLongPath
+    End Function
+
+    ''' <summary>
+    ''' Lists the Rscript of each R installation under Program Files\R\*\bin and every Rscript on
+    ''' the PATH, reporting each one on the splash when one is given.
+    ''' </summary>
+    Private Sub getREngines(ByVal dlgSplash As frmSplash)
+        Dim lstFolders As New List(Of String)
+        Dim strRFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "R")
+
+        If IO.Directory.Exists(strRFolder) Then
+            For Each strVersion As String In IO.Directory.GetDirectories(strRFolder)
+                lstFolders.Add(IO.Path.Combine(strVersion, "bin"))
+            Next
+        End If
+        lstFolders.AddRange(Environment.GetEnvironmentVariable("PATH").Split(IO.Path.PathSeparator))
+
+        KryptonComboBox1.Items.Clear()
+        For Each strFolder As String In lstFolders
+            For Each strEngine As String In {IO.Path.Combine(strFolder, "Rscript.exe"), IO.Path.Combine(strFolder, "Rscript")}
+                If IO.File.Exists(strEngine) And Not KryptonComboBox1.Items.Contains(strEngine) Then
+                    KryptonComboBox1.Items.Add(strEngine)
+                    If dlgSplash IsNot Nothing Then
+                        dlgSplash.KryptonLabel1.Text = "R engine found: " & strEngine
+                        dlgSplash.Refresh()
+                    End If
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows the splash while the R engines are searched and selects the last one, as Refresh
+    ''' does. Lists the R scripts that lie beside the program, and opens a .GFF file given on the
+    ''' command line.
+    ''' </summary>
+    Private Sub frmGasFit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        frmSplash.Show()
+        frmSplash.Refresh()
+
+        Call getREngines(frmSplash)
+        If KryptonComboBox1.Items.Count > 0 Then KryptonComboBox1.Text = CStr(KryptonComboBox1.Items.Item(KryptonComboBox1.Items.Count - 1))
+        KryptonButton13.Visible = True
+        KryptonButton14.Visible = True
+
+        KryptonComboBox2.Items.AddRange(IO.Directory.GetFiles(My.Application.Info.DirectoryPath, "*.R"))
+        If KryptonComboBox2.Items.Count > 0 Then KryptonComboBox2.Text = CStr(KryptonComboBox2.Items.Item(0))
+
+        If My.Application.CommandLineArgs.Count > 0 AndAlso My.Application.CommandLineArgs(0).ToUpper.EndsWith(".GFF") Then
+            strGasFitFilename = My.Application.CommandLineArgs(0)
+            AutoOpen = True
+            KryptonButton2_Click(Me, EventArgs.Empty)
+            AutoOpen = False
+        End If
+
+        frmSplash.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Stops the running analysis. ProcessExited then reports the kill.
+    ''' </summary>
+    Private Sub KryptonButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton3.Click
+        UserRequestedStop = True
+        If LaunchedProcess IsNot Nothing AndAlso LaunchedProcess.HasExited = False Then
+            LaunchedProcess.Kill()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Selects the dataset file (KryptonButton7) or the parameters file (KryptonButton12).
+    ''' </summary>
+    Private Sub KryptonButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton7.Click, KryptonButton12.Click
+        With OpenFileDialog1
+            .FileName = ""
+            If strWorkDirectory <> "" Then
+                .InitialDirectory = strWorkDirectory
+            End If
+            If sender Is KryptonButton7 Then
+                .Filter = "Dataset files (*.csv;*.txt)|*.csv;*.txt|All files (*.*)|*.*"
+            Else
+                .Filter = "Parameters files (*.XML)|*.XML|All files (*.*)|*.*"
+            End If
+            .CheckFileExists = True
+            If .ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                Exit Sub
+            End If
+            SetFilename(If(sender Is KryptonButton7, KryptonTextBox1, KryptonTextBox2), .FileName)
+        End With
+    End Sub
+
+    Private Sub KryptonTextBox1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles KryptonTextBox1.DragDrop, KryptonTextBox2.DragDrop
+        SetFilename(CType(sender, ComponentFactory.Krypton.Toolkit.KryptonTextBox), e.Data.GetData(DataFormats.FileDrop)(0))
+    End Sub
+
+    ''' <summary>
+    ''' Puts a chosen file in its box. The dataset's folder becomes the work directory, as on Load.
+    ''' </summary>
+    Private Sub SetFilename(ByVal objTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox, ByVal strFile As String)
+        objTextBox.Text = strFile
+        If objTextBox Is KryptonTextBox1 Then strWorkDirectory = IO.Path.GetDirectoryName(strFile)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the dataset file (KryptonButton11) or the parameters file (KryptonButton10) with its
+    ''' associated application.
+    ''' </summary>
+    Private Sub KryptonButton11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton11.Click, KryptonButton10.Click
+        Try
+            Process.Start(If(sender Is KryptonButton11, KryptonTextBox1.Text, KryptonTextBox2.Text))
+        Catch ex As Exception
+            MessageBox.Show("The following error(s) occurred:" & Environment.NewLine & Environment.NewLine & ex.Message, "GasFit System", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Edits the dataset file (KryptonButton8) or the parameters file (KryptonButton9) in the
+    ''' simple editor.
+    ''' </summary>
+    Private Sub KryptonButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton8.Click, KryptonButton9.Click
+        Dim objEditor As New frmEditor()
+        objEditor.TextBox2.Text = If(sender Is KryptonButton8, KryptonTextBox1.Text, KryptonTextBox2.Text)
+        objEditor.Text = "Editor - " & IO.Path.GetFileName(objEditor.TextBox2.Text)
+        objEditor.Show()
+    End Sub
+
+    ''' <summary>
+    ''' While R runs (the Stop button is enabled), alternates the Run button's image from ImageList1
+    ''' and blinks the "R Running..." label. After the run it stops and puts the Run image back.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If KryptonButton3.Enabled Then
+            intRImage = (intRImage + 1) Mod ImageList1.Images.Count
+            KryptonLabel10.Visible = Not KryptonLabel10.Visible
+        Else
+            Timer1.Stop()
+            intRImage = ImageList1.Images.IndexOfKey("script32R4.png")
+        End If
+        KryptonButton4.Values.Image = ImageList1.Images(intRImage)
+    End Sub
+
+    ''' <summary>
+    ''' Every "Update log" seconds while R runs, adds a line to the log view telling how long R has
+    ''' been running and the processor time it has used.
+    ''' </summary>
+    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        Timer2.Interval = CInt(KryptonNumericUpDown1.Value) * 1000
+        If LaunchedProcess Is Nothing OrElse LaunchedProcess.HasExited Then
+            Exit Sub
+        End If
+        TextBox7.AppendText(Format(Now, "HH:mm:ss") & "  R process " & ProcessID & " running for " & (Now - LaunchedProcess.StartTime).ToString("hh\:mm\:ss") & ", processor time " & LaunchedProcess.TotalProcessorTime.ToString("hh\:mm\:ss") & Environment.NewLine)
+    End Sub
+
 End Class

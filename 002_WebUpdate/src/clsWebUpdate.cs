@@ -20,6 +20,8 @@ namespace WebUpdate {
         
         private string _setupfilename;
         
+        private string _runfilename;
+        
         private string _appname;
         
         private string _appdescription;
@@ -56,6 +58,7 @@ namespace WebUpdate {
             this._uri = "";
             this._updatefile = "";
             this._setupfilename = "";
+            this._runfilename = "";
             this._appname = "";
             this._appdescription = "";
             this._appmajor = 0;
@@ -120,6 +123,16 @@ namespace WebUpdate {
             }
             set {
                 _setupfilename = Conversions.ToString(value);
+            }
+        }
+        
+        public object runfilename {
+            get {
+                object objectValue = RuntimeHelpers.GetObjectValue(_runfilename);
+                return objectValue;
+            }
+            set {
+                _runfilename = Conversions.ToString(value);
             }
         }
         
