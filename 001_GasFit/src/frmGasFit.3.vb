@@ -427,6 +427,7 @@ Partial Public Class frmGasFit
             ' -----------------------------------------------------------------
             objProcess.Close()
             objProcess = Nothing
+            LaunchedProcess = Nothing
             ' -----------------------------------------------------------------
 
         Catch ex As Exception
