@@ -9,6 +9,7 @@ Imports System.Runtime.InteropServices
 <Assembly: AssemblyTrademark("GasFit System")>
 
 <Assembly: ComVisible(False)>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("GasFit.Tests")>
 
 <Assembly: AssemblyVersion("1.0.0.0")>
 <Assembly: AssemblyFileVersion("1.0.0.0")>
