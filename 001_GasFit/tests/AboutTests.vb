@@ -114,7 +114,7 @@ Public Class AboutTests
             Assert.Equal("The following error(s) occurred:" & Environment.NewLine & Environment.NewLine & "User cancelled download.", objBoxes.Texts.Last)
         End Using
         Assert.Null(ProgressForm)
-        Assert.False(File.Exists(strDesktopFile))
+        Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(strDesktopFile), "gasfit_setup_1-0-0-1.zip")))
     End Sub
 
     <Fact>
