@@ -61,25 +61,27 @@ Partial Public Class frmGasFit
                         strIn = child.InnerText
                         Select Case key.ToUpper
                             Case "DATASET_FILENAME"
-                                ' A dataset path that no longer exists is shown with a marker in
-                                ' red. strWorkDirectory and strFilename keep their previous values
-                                ' in that case.
+                                ' A dataset path that no longer exists is shown in red, and kept
+                                ' as it is so that a later save writes it back unchanged.
+                                ' strWorkDirectory keeps its previous value in that case.
                                 If File.Exists(strIn) Then
+                                    KryptonTextBox1.ResetForeColor()
                                     KryptonTextBox1.Text = strIn
                                     ' strWorkDirectory becomes the starting folder for the open
                                     ' and save dialogs.
                                     strWorkDirectory = Path.GetDirectoryName(KryptonTextBox1.Text)
                                     strFilename = KryptonTextBox1.Text
                                 Else
-                                    KryptonTextBox1.Text = strIn & " (NOT FOUND)"
+                                    KryptonTextBox1.Text = strIn
                                     KryptonTextBox1.ForeColor = Color.Red
                                 End If
                             Case "PARM_FILENAME"
                                 If File.Exists(strIn) Then
+                                    KryptonTextBox2.ResetForeColor()
                                     KryptonTextBox2.Text = strIn
                                     strParmsFilename = KryptonTextBox2.Text
                                 Else
-                                    KryptonTextBox2.Text = strIn & " (NOT FOUND)"
+                                    KryptonTextBox2.Text = strIn
                                     KryptonTextBox2.ForeColor = Color.Red
                                 End If
                             Case "READ_SETUP"
