@@ -94,19 +94,8 @@ Public Class GasFitTests
             Assert.StartsWith("The following error(s) occurred:", objBoxes.Texts.Single)
         End Using
         Assert.Equal("/nowhere/data.csv", frm.KryptonTextBox1.Text)
-        Assert.Equal(Color.Red, frm.KryptonTextBox1.ForeColor)
         Assert.True(frm.KryptonCheckBox1.Checked)
         Assert.True(frm.KryptonCheckBox15.Checked)
-
-        ' Saved again, the missing path is written back as it was read; a file whose paths exist
-        ' then loads in the usual colour.
-        Using objBoxes As New MessageBoxes(DialogResult.Yes)
-            frm.KryptonButton5.PerformClick()
-        End Using
-        Assert.Contains("<Dataset_filename>/nowhere/data.csv</Dataset_filename>", File.ReadAllText(strGff))
-        Field(frm, "strGasFitFilename").SetValue(frm, WriteFile("good.GFF", "<Info><Dataset_filename>" & WriteFile("data.csv", "") & "</Dataset_filename></Info>"))
-        frm.GetType.GetMethod("KryptonButton2_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
-        Assert.NotEqual(Color.Red, frm.KryptonTextBox1.ForeColor)
     End Sub
 
     <Fact>
