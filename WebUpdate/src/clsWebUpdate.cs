@@ -6,7 +6,6 @@ namespace WebUpdate {
     using System.Diagnostics;
     using System.IO;
     using System.Net;
-    using System.Runtime.CompilerServices;
     using System.Windows.Forms;
     
     public class clsWebUpdate {
@@ -78,8 +77,7 @@ namespace WebUpdate {
         
         public object blnError {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_blnError);
-                return objectValue;
+                return _blnError;
             }
             set {
                 _blnError = Conversions.ToBoolean(value);
@@ -88,8 +86,7 @@ namespace WebUpdate {
         
         public object strErrorMsg {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_strErrorMsg);
-                return objectValue;
+                return _strErrorMsg;
             }
             set {
                 _strErrorMsg = Conversions.ToString(value);
@@ -98,8 +95,7 @@ namespace WebUpdate {
         
         public object uri {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_uri);
-                return objectValue;
+                return _uri;
             }
             set {
                 _uri = Conversions.ToString(value);
@@ -108,8 +104,7 @@ namespace WebUpdate {
         
         public object updatefile {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_updatefile);
-                return objectValue;
+                return _updatefile;
             }
             set {
                 _updatefile = Conversions.ToString(value);
@@ -118,8 +113,7 @@ namespace WebUpdate {
         
         public object setupfilename {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_setupfilename);
-                return objectValue;
+                return _setupfilename;
             }
             set {
                 _setupfilename = Conversions.ToString(value);
@@ -128,8 +122,7 @@ namespace WebUpdate {
         
         public object runfilename {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_runfilename);
-                return objectValue;
+                return _runfilename;
             }
             set {
                 _runfilename = Conversions.ToString(value);
@@ -138,8 +131,7 @@ namespace WebUpdate {
         
         public object appname {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_appname);
-                return objectValue;
+                return _appname;
             }
             set {
                 _appname = Conversions.ToString(value);
@@ -148,8 +140,7 @@ namespace WebUpdate {
         
         public object appdescription {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_appdescription);
-                return objectValue;
+                return _appdescription;
             }
             set {
                 _appdescription = Conversions.ToString(value);
@@ -158,8 +149,7 @@ namespace WebUpdate {
         
         public object appmajor {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_appmajor);
-                return objectValue;
+                return _appmajor;
             }
             set {
                 _appmajor = Conversions.ToInteger(value);
@@ -168,8 +158,7 @@ namespace WebUpdate {
         
         public object appminor {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_appminor);
-                return objectValue;
+                return _appminor;
             }
             set {
                 _appminor = Conversions.ToInteger(value);
@@ -178,8 +167,7 @@ namespace WebUpdate {
         
         public object appbuild {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_appbuild);
-                return objectValue;
+                return _appbuild;
             }
             set {
                 _appbuild = Conversions.ToInteger(value);
@@ -188,8 +176,7 @@ namespace WebUpdate {
         
         public object apprevision {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_apprevision);
-                return objectValue;
+                return _apprevision;
             }
             set {
                 _apprevision = Conversions.ToInteger(value);
@@ -198,8 +185,7 @@ namespace WebUpdate {
         
         public object downloadedfile {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_downloadedfile);
-                return objectValue;
+                return _downloadedfile;
             }
             set {
                 _downloadedfile = Conversions.ToString(value);
@@ -208,8 +194,7 @@ namespace WebUpdate {
         
         public object installit {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_installit);
-                return objectValue;
+                return _installit;
             }
             set {
                 _installit = Conversions.ToBoolean(value);
@@ -218,8 +203,7 @@ namespace WebUpdate {
         
         public object downloadit {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_downloadit);
-                return objectValue;
+                return _downloadit;
             }
             set {
                 _downloadit = Conversions.ToBoolean(value);
@@ -228,8 +212,7 @@ namespace WebUpdate {
         
         public object savedownloadedfile {
             get {
-                object objectValue = RuntimeHelpers.GetObjectValue(_savedownloadedfile);
-                return objectValue;
+                return _savedownloadedfile;
             }
             set {
                 _savedownloadedfile = Conversions.ToBoolean(value);
