@@ -286,9 +286,7 @@ namespace WebUpdate {
                     while ((updatearrayi <= Information.UBound(updatestringarray, 1)));
                 }
             }
-            catch (Exception exc) {
-                ProjectData.SetProjectError(exc);
-                Exception ex = exc;
+            catch (Exception ex) {
                 returnValue = false;
                 this._blnError = true;
                 if ((this._strErrorMsg.Length > 0)) {
@@ -297,11 +295,10 @@ namespace WebUpdate {
                 else {
                     this._strErrorMsg = ex.Message;
                 }
-                ProjectData.ClearProjectError();
             }
             if (((returnValue && this._downloadit) 
                         && (this._blnError == false))) {
-                object anUpdatedAvailable = this.DownloadUpdate_Progress();
+                this.DownloadUpdate_Progress();
             }
             return returnValue;
         }
@@ -315,9 +312,7 @@ namespace WebUpdate {
                 DownloadUpdateClient.DownloadFile((this._uri + this._setupfilename), tempfilename);
                 returnValue = true;
             }
-            catch (Exception exc) {
-                ProjectData.SetProjectError(exc);
-                Exception ex = exc;
+            catch (Exception ex) {
                 returnValue = false;
                 this._blnError = true;
                 if ((this._strErrorMsg.Length > 0)) {
@@ -326,7 +321,6 @@ namespace WebUpdate {
                 else {
                     this._strErrorMsg = ex.Message;
                 }
-                ProjectData.ClearProjectError();
             }
             return returnValue;
         }
@@ -389,12 +383,10 @@ namespace WebUpdate {
                     this._downloadedfile = tempfilename;
                 }
                 if (this._installit) {
-                    object anUpdatedAvailable = this.InstallUpdate();
+                    this.InstallUpdate();
                 }
             }
-            catch (Exception exc) {
-                ProjectData.SetProjectError(exc);
-                Exception ex = exc;
+            catch (Exception ex) {
                 if ((outputStream != null)) {
                     outputStream.Close();
                     outputStream = null;
@@ -411,7 +403,6 @@ namespace WebUpdate {
                 else {
                     this._strErrorMsg = ex.Message;
                 }
-                ProjectData.ClearProjectError();
             }
             return returnValue;
         }
@@ -428,9 +419,7 @@ namespace WebUpdate {
                     returnValue = true;
                 }
             }
-            catch (Exception exc) {
-                ProjectData.SetProjectError(exc);
-                Exception ex = exc;
+            catch (Exception ex) {
                 returnValue = false;
                 this._blnError = true;
                 if ((this._strErrorMsg.Length > 0)) {
@@ -439,7 +428,6 @@ namespace WebUpdate {
                 else {
                     this._strErrorMsg = ex.Message;
                 }
-                ProjectData.ClearProjectError();
             }
             return returnValue;
         }
@@ -488,10 +476,8 @@ namespace WebUpdate {
                     try {
                         ZipEntry = ZipInStream.GetNextEntry();
                     }
-                    catch (Exception ex) {
-                        ProjectData.SetProjectError(ex);
+                    catch (Exception) {
                         ZipEntry = null;
-                        ProjectData.ClearProjectError();
                     }
                 }
                 if (ZipInStream != null) {
@@ -501,9 +487,7 @@ namespace WebUpdate {
                     streamWriter.Close();
                 }
             }
-            catch (Exception exc) {
-                ProjectData.SetProjectError(exc);
-                Exception ex = exc;
+            catch (Exception ex) {
                 returnValue = "";
                 this._blnError = true;
                 if ((this._strErrorMsg.Length > 0)) {
@@ -512,7 +496,6 @@ namespace WebUpdate {
                 else {
                     this._strErrorMsg = ex.Message;
                 }
-                ProjectData.ClearProjectError();
             }
             return returnValue;
         }
@@ -569,11 +552,8 @@ namespace WebUpdate {
                     return returnValue;
                 }
             }
-            catch (Exception exc) {
-                ProjectData.SetProjectError(exc);
-                Exception ex = exc;
+            catch (Exception) {
                 returnValue = Size.ToString();
-                ProjectData.ClearProjectError();
                 return returnValue;
             }
             return Size.ToString();
