@@ -226,34 +226,34 @@ namespace WebUpdate {
                 StreamReader CheckUpdateStream = new StreamReader(CheckUpdateClient.OpenRead((this._uri + this._updatefile)));
                 string CheckUpdateText = CheckUpdateStream.ReadToEnd();
                 CheckUpdateStream.Close();
-                if ((Operators.CompareString(CheckUpdateText, "", false) != 0)) {
-                    string[] updatestringarray = Strings.Split(CheckUpdateText, ";", -1, CompareMethod.Binary);
-                    long updatearrayi = 0L;
+                if ((CheckUpdateText != "")) {
+                    string[] updatestringarray = Strings.Split(CheckUpdateText, ";");
+                    int updatearrayi = 0;
                     do {
-                        if ((Operators.CompareString(this._appname, "", false) == 0)) {
+                        if (string.IsNullOrEmpty(this._appname)) {
                             break;
                         }
-                        if (updatestringarray[((int)(updatearrayi))].ToLower().Contains(this._appname.ToLower())) {
-                            string[] linestringarray = Strings.Split(updatestringarray[((int)(updatearrayi))], ",", -1, CompareMethod.Binary);
-                            string[] vers = Strings.Split(linestringarray[1], ".", -1, CompareMethod.Binary);
-                            if ((checked((Information.UBound(vers, 1) + 1)) >= 1)) {
-                                if ((Operators.CompareString(vers[0], "", false) != 0)) {
-                                    this.webappmajor = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[0]))))));
+                        if (updatestringarray[updatearrayi].ToLower().Contains(this._appname.ToLower())) {
+                            string[] linestringarray = Strings.Split(updatestringarray[updatearrayi], ",");
+                            string[] vers = Strings.Split(linestringarray[1], ".");
+                            if ((vers.Length >= 1)) {
+                                if ((vers[0] != "")) {
+                                    this.webappmajor = checked((int)Math.Round(Convert.ToSingle(vers[0])));
                                 }
                             }
-                            if ((checked((Information.UBound(vers, 1) + 1)) >= 2)) {
-                                if ((Operators.CompareString(vers[1], "", false) != 0)) {
-                                    this.webappminor = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[1]))))));
+                            if ((vers.Length >= 2)) {
+                                if ((vers[1] != "")) {
+                                    this.webappminor = checked((int)Math.Round(Convert.ToSingle(vers[1])));
                                 }
                             }
-                            if ((checked((Information.UBound(vers, 1) + 1)) >= 3)) {
-                                if ((Operators.CompareString(vers[2], "", false) != 0)) {
-                                    this.webappbuild = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[2]))))));
+                            if ((vers.Length >= 3)) {
+                                if ((vers[2] != "")) {
+                                    this.webappbuild = checked((int)Math.Round(Convert.ToSingle(vers[2])));
                                 }
                             }
-                            if ((checked((Information.UBound(vers, 1) + 1)) >= 4)) {
-                                if ((Operators.CompareString(vers[3], "", false) != 0)) {
-                                    this.webapprevision = checked((int)(Math.Round(((double)(System.Convert.ToSingle(vers[3]))))));
+                            if ((vers.Length >= 4)) {
+                                if ((vers[3] != "")) {
+                                    this.webapprevision = checked((int)Math.Round(Convert.ToSingle(vers[3])));
                                 }
                             }
                             if ((this.webappmajor > this._appmajor)) {
@@ -281,9 +281,9 @@ namespace WebUpdate {
                             }
                             break;
                         }
-                        updatearrayi = checked((updatearrayi + 1L));
+                        updatearrayi++;
                     }
-                    while ((updatearrayi <= Information.UBound(updatestringarray, 1)));
+                    while ((updatearrayi < updatestringarray.Length));
                 }
             }
             catch (Exception ex) {
@@ -357,7 +357,7 @@ namespace WebUpdate {
                     } else {
                         this.AmountDownloadedChanged(bytesCount, frm);
                     }
-                    if ((Operators.CompareString(frm.KryptonButton1.Text, "Canceling...", false) == 0)) {
+                    if ((frm.KryptonButton1.Text == "Canceling...")) {
                         throw new ArgumentException("User cancelled download.");
                     }
                     Application.DoEvents();
@@ -532,23 +532,23 @@ namespace WebUpdate {
             
             try {
                 long KiloByte = 1024;
-                long MegaByte = checked((KiloByte * KiloByte));
+                long MegaByte = KiloByte * KiloByte;
                 if ((Size < KiloByte)) {
                     returnValue = (Size.ToString("D") + " bytes");
                     return returnValue;
                 }
-                if (((((double)(Size)) / ((double)(KiloByte))) < 1000)) {
-                    returnValue = ((((double)(Size)) / ((double)(KiloByte))).ToString("N") + "KB");
+                if ((((double)Size / KiloByte) < 1000)) {
+                    returnValue = (((double)Size / KiloByte).ToString("N") + "KB");
                     return returnValue;
                 }
-                if ((((((double)(Size)) / ((double)(KiloByte))) < 1000000)) 
-                            && (((((double)(Size)) / ((double)(KiloByte))) >= 1000))) {
-                    returnValue = ((((double)(Size)) / ((double)(MegaByte))).ToString("N") + "MB");
+                if (((((double)Size / KiloByte) < 1000000)) 
+                            && ((((double)Size / KiloByte) >= 1000))) {
+                    returnValue = (((double)Size / MegaByte).ToString("N") + "MB");
                     return returnValue;
                 }
-                if ((((((double)(Size)) / ((double)(KiloByte))) < 10000000)) 
-                            && (((((double)(Size)) / ((double)(KiloByte))) >= 1000000))) {
-                    returnValue = ((((double)(Size)) / ((double)(MegaByte)) / KiloByte).ToString("N") + "GB");
+                if (((((double)Size / KiloByte) < 10000000)) 
+                            && ((((double)Size / KiloByte) >= 1000000))) {
+                    returnValue = (((double)Size / MegaByte / KiloByte).ToString("N") + "GB");
                     return returnValue;
                 }
             }
