@@ -10,7 +10,7 @@ Public Class frmAbout
 
     End Sub
 
-    Private Sub frmAbout2_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmAbout_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         KryptonLabel3.Text = String.Format(KryptonLabel3.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build, My.Application.Info.Version.Revision)
         KryptonLabel4.Text = My.Application.Info.Copyright

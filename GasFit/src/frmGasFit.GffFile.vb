@@ -184,18 +184,18 @@ Partial Public Class frmGasFit
     Private Sub KryptonButton5_Click(sender As System.Object, e As System.EventArgs) Handles KryptonButton5.Click
         ' Holds a DialogResult. It stays 0 when the file does not exist, so it matches neither
         ' Cancel nor No.
-        Dim boolOverwrite As Integer
+        Dim intOverwrite As Integer
 
         If File.Exists(strGasFitFilename) Then
-            boolOverwrite = MessageBox.Show("File '" & strGasFitFilename & "' already exists. Overwrite?", "GasFit System", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-            If boolOverwrite = DialogResult.Cancel Then
+            intOverwrite = MessageBox.Show("File '" & strGasFitFilename & "' already exists. Overwrite?", "GasFit System", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            If intOverwrite = DialogResult.Cancel Then
                 Exit Sub
             End If
         End If
 
         ' This path is taken for a first save (no existing file) or when the user chose No, and
         ' behaves as Save As.
-        If Not File.Exists(strGasFitFilename) Or boolOverwrite = DialogResult.No Then
+        If Not File.Exists(strGasFitFilename) Or intOverwrite = DialogResult.No Then
             With SaveFileDialog1
                 .FileName = ""
                 ' The dataset's folder takes priority over the folder of the current settings
