@@ -25,7 +25,7 @@ Partial Public Class frmGasFit
     Private Sub KryptonButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton4.Click
         ' --------------------------------------------------------------------
         Dim strUsrR As String = "SCRIPT_KEY"
-        Dim objApp As New CryptoRegLib.clsCrypto
+        Dim objCrypto As New CryptoRegLib.clsCrypto
         ' ---------------------------------------------------------------------
 
         Try
@@ -70,7 +70,7 @@ Partial Public Class frmGasFit
             ' GetTempFileName creates an empty file with a unique name. The decrypted copy goes
             ' there, and R is given that copy's path rather than the one in KryptonComboBox2.
             Dim strScriptFilename As String = My.Computer.FileSystem.GetTempFileName()
-            objApp.FileDecrypt(KryptonComboBox2.Text, strScriptFilename, strUsrR)
+            objCrypto.FileDecrypt(KryptonComboBox2.Text, strScriptFilename, strUsrR)
             ' -----------------------------------------------------------------
             ' Shorten paths for Windows XP (<= 256)
             ' -----------------------------------------------------------------
@@ -307,8 +307,8 @@ Partial Public Class frmGasFit
                 Dim SortedTextError As String
                 If arrOutput.Length > 1 Then
                     For x = 0 To arrOutput.Length - 1
-                        If arrOutput(CInt(x)) <> "" Then
-                            SortedText = SortedText & Environment.NewLine & arrOutput(CInt(x))
+                        If arrOutput(x) <> "" Then
+                            SortedText = SortedText & Environment.NewLine & arrOutput(x)
                         End If
                     Next
                 Else
@@ -328,8 +328,8 @@ Partial Public Class frmGasFit
                 SortedTextError = String.Empty
                 If arrOutputError.Length > 1 Then
                     For x = 0 To arrOutputError.Length - 1
-                        If arrOutputError(CInt(x)) <> "" Then
-                            SortedTextError = SortedTextError & Environment.NewLine & arrOutputError(CInt(x))
+                        If arrOutputError(x) <> "" Then
+                            SortedTextError = SortedTextError & Environment.NewLine & arrOutputError(x)
                         End If
                     Next
                 Else
@@ -656,9 +656,7 @@ Partial Public Class frmGasFit
         KryptonButton14.Visible = False
         KryptonLabel10.Visible = True
 
-        Dim dlgSplash As frmSplash = Nothing
-
-        Call getREngines(dlgSplash)
+        Call getREngines(Nothing)
         If KryptonComboBox1.Items.Count > 0 Then KryptonComboBox1.Text = CStr(KryptonComboBox1.Items.Item(KryptonComboBox1.Items.Count - 1))
 
         KryptonButton13.Visible = True

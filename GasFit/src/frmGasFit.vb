@@ -163,7 +163,7 @@ Partial Public Class frmGasFit
     Private Function GetShortPathName(ByVal strLongPath As String, ByVal intBufferSize As DirectoryPathLength) As String
         Dim objStringBuilder As New StringBuilder(intBufferSize)
         Try
-            Dim intLength As Integer = GetShortPathName(strLongPath, objStringBuilder, CInt(intBufferSize))
+            Dim intLength As Integer = GetShortPathName(strLongPath, objStringBuilder, intBufferSize)
             If intLength > 0 And intLength <= intBufferSize Then Return objStringBuilder.ToString
         Catch ex As Exception
         End Try
